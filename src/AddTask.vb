@@ -186,7 +186,8 @@ Public Class AddTask
             item = lblItem.Text
             Main.TasksList.Items.Item(item).Remove()
             If Main.TasksList.Items.Count <> 0 Then
-                Dim file As New StreamWriter(My.Application.Info.DirectoryPath & "\tasks\" & Main.TasksGroupBox.Text.Remove(0, 8) & ".txt")
+                Dim file As New StreamWriter(My.Application.Info.DirectoryPath & "\tasks\" & Main.TasksGroupBox.Text.Remove(0, word(19).Length + 3) & ".txt")
+                file.NewLine = vbCrLf
                 Dim i As Integer
                 For i = 0 To Main.TasksList.Items.Count - 1
                     Dim senderItem As Object = Main.TasksList.Items.Item(i)
@@ -197,7 +198,7 @@ Public Class AddTask
             Else
                 ' The file is deleted rather than left empty. An empty file would split into one
                 ' blank line with too few fields, and the loader would fail on it.
-                My.Computer.FileSystem.DeleteFile(My.Application.Info.DirectoryPath & "\tasks\" & Main.TasksGroupBox.Text.Remove(0, 8) & ".txt")
+                My.Computer.FileSystem.DeleteFile(My.Application.Info.DirectoryPath & "\tasks\" & Main.TasksGroupBox.Text.Remove(0, word(19).Length + 3) & ".txt")
             End If
             ' The target day's tasks are loaded before the moved task is appended, so rewriting
             ' that file keeps them.
@@ -309,7 +310,7 @@ Public Class AddTask
             End If
         End If
         Try
-            DateTimePicker1.Value = CDate(Main.TasksGroupBox.Text.Remove(0, 8))
+            DateTimePicker1.Value = CDate(Main.TasksGroupBox.Text.Remove(0, word(19).Length + 3))
         Catch ex As Exception
             DateTimePicker1.Value = Today
         End Try
@@ -333,6 +334,7 @@ Public Class AddTask
 
     Private Sub pisanjevdatoteko()
         Dim file As New StreamWriter(My.Application.Info.DirectoryPath & "\tasks\" & CStr(DateTimePicker1.Value) & ".txt")
+        file.NewLine = vbCrLf
         Dim i As Integer
         For i = 0 To Main.TasksList.Items.Count - 1
             Dim senderItem As Object = Main.TasksList.Items.Item(i)

@@ -61,6 +61,7 @@ Public Class ChooseAlarmOption
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         If RadioButton1.Checked Then
+            Main.SnoozeTimer.Enabled = False
             Main.AlarmStatusLabel.Text = word(32)
             Main.TurnOnButton.Text = word(34)
 

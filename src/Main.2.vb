@@ -106,7 +106,7 @@ Partial Public Class Main
     ''' </summary>
     Private Sub Main_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' If the value is absent, the default True shows the splash screen.
-        If My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Valvozo Solvaria\Organizer 2.0\", "show splash screen at startup", True) = True Then
+        If My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\EvraVan\Organizer 2.0\", "show splash screen at startup", True) = True Then
             SplashScreen.Show()
             Me.UseWaitCursor = True
         End If
@@ -346,9 +346,9 @@ Partial Public Class Main
 
     Private Sub RefreshTimer_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles RefreshTimer.Tick
         ' The match is textual. The alarm fires only on a tick whose text equals the picked date
-        ' and second exactly, with the padding variants listed for the time.
+        ' and second exactly; the time picker shows the long time format, as the clock time below.
         If DatePicker.Text = Today.Day & "." & Today.Month & "." & Today.Year Then
-            If TimePicker.Text = TimeOfDay.Hour & ":" & TimeOfDay.Minute & ":" & TimeOfDay.Second Or TimePicker.Text = "0" & TimeOfDay.Hour & ":" & TimeOfDay.Minute & ":" & TimeOfDay.Second Or TimePicker.Text = TimeOfDay.Hour & ":0" & TimeOfDay.Minute & ":" & TimeOfDay.Second Or TimePicker.Text = TimeOfDay.Hour & ":" & TimeOfDay.Minute & ":0" & TimeOfDay.Second Then
+            If TimePicker.Text = TimeOfDay.ToLongTimeString() Then
                 ' Resets the controls much like turn_off. The snooze timer, stevilominut and
                 ' turned_on are not touched here.
                 AlarmFullScreen.Show()

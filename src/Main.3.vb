@@ -12,7 +12,7 @@ Partial Public Class Main
     ''' This is a numbered text table; saved task files store its values, such as the priority and
     ''' no-alarm texts, so changing an entry stops older files from matching.
     ''' </summary>
-    Dim word As Object()
+    Friend word(600) As Object
 
     Friend WithEvents CalendarStatusLabel As System.Windows.Forms.ToolStripStatusLabel
 
@@ -26,7 +26,7 @@ Partial Public Class Main
         ElseIf nastavitev = word(62) Then
             AnalogClock1.Caption = Today
         ElseIf nastavitev = word(63) Then
-            AnalogClock1.Caption = day()
+            AnalogClock1.Caption = get_day()
         End If
 
         ' If today's file exists but the alarm list is still empty, the label keeps its previous
@@ -88,9 +88,11 @@ Partial Public Class Main
         ' The label text is converted to Integer, so non-numeric text throws InvalidCastException.
         stevilominut = SnoozeMinutes.Text
         AlarmStatusLabel.Text = word(172) & ", " & stevilominut - 1 & " " & word(173)
-        ' The status shows one less than the label, and the full-screen alarm opens when the label
-        ' reads 1.
+        ' The label counts the minutes left down by one each tick, and the full-screen alarm opens
+        ' when it reaches 0; the snooze then ends until ChooseAlarmOption starts another.
+        SnoozeMinutes.Text = stevilominut - 1
         If (stevilominut - 1) = 0 Then
+            SnoozeTimer.Enabled = False
             AlarmFullScreen.Show()
 
         End If
@@ -219,6 +221,7 @@ Partial Public Class Main
         Else
             ' The file format is one line per task with five tab-separated fields in column order.
             Dim Writer As New System.IO.StreamWriter(My.Application.Info.DirectoryPath & "\tasks\" & TasksGroupBox.Text.Remove(0, word(19).Length + 3) & ".txt")
+            Writer.NewLine = vbCrLf
             For j As Integer = 0 To TasksList.Items.Count - 1
                 Dim Item As Object
                 Dim tab As Object
@@ -251,9 +254,9 @@ Partial Public Class Main
                 TasksList.EndUpdate()
             End If
         End If
-        ' The order is saved after every call, even when nothing was moved; here the file name is
-        ' the caption after its first 8 characters.
-        Dim Writer As New System.IO.StreamWriter(My.Application.Info.DirectoryPath & "\tasks\" & TasksGroupBox.Text.Remove(0, 8) & ".txt")
+        ' The order is saved after every call, even when nothing was moved.
+        Dim Writer As New System.IO.StreamWriter(My.Application.Info.DirectoryPath & "\tasks\" & TasksGroupBox.Text.Remove(0, word(19).Length + 3) & ".txt")
+        Writer.NewLine = vbCrLf
         For i As Integer = 0 To TasksList.Items.Count - 1
             Dim Item As Object
             Dim tab As Object
@@ -308,9 +311,9 @@ Partial Public Class Main
     Private Sub NewToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewToolStripButton1.Click
         If Not TasksList.Items.Count = 0 Then
             Dim answer As Object
-            answer = MsgBox(word(174) & " " & TasksGroupBox.Text.Remove(0, 8) & ". " & word(168), vbQuestion & vbYesNo)
+            answer = MsgBox(word(174) & " " & TasksGroupBox.Text.Remove(0, word(19).Length + 3) & ". " & word(168), vbQuestion & vbYesNo)
             If answer = vbYes Then
-                My.Computer.FileSystem.DeleteFile(My.Application.Info.DirectoryPath & "\tasks\" & TasksGroupBox.Text.Remove(0, 8) & ".txt")
+                My.Computer.FileSystem.DeleteFile(My.Application.Info.DirectoryPath & "\tasks\" & TasksGroupBox.Text.Remove(0, word(19).Length + 3) & ".txt")
                 TasksList.Items.Clear()
             End If
         End If
@@ -419,8 +422,7 @@ Partial Public Class Main
             Else
                 TasksList.Items.Clear()
             End If
-            ' Here the caption is word(19) followed directly by the date.
-            TasksGroupBox.Text = word(19) & Calendar.SelectionRange.Start
+            TasksGroupBox.Text = word(19) & " - " & Today
         End If
     End Sub
 

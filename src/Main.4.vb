@@ -111,11 +111,11 @@ Partial Public Class Main
     Private Sub NewToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles NewToolStripMenuItem.Click
         If TasksList.Items.Count <> 0 Then
             Dim new_list As Object
-            ' The first eight characters of the group box caption are dropped. The rest is used as
-            ' the list name here and as the file name below.
-            new_list = MsgBox(Me.word(174) & " " & TasksGroupBox.Text.Remove(0, 8) & ". " & Me.word(168), 32 & 4)
+            ' The caption after word(19) & " - " is used as the list name here and as the file
+            ' name below.
+            new_list = MsgBox(Me.word(174) & " " & TasksGroupBox.Text.Remove(0, word(19).Length + 3) & ". " & Me.word(168), 32 & 4)
             If new_list = MsgBoxResult.Yes Then
-                My.Computer.FileSystem.DeleteFile(My.Application.Info.DirectoryPath & "\tasks\" & TasksGroupBox.Text.Remove(0, 8) & ".txt")
+                My.Computer.FileSystem.DeleteFile(My.Application.Info.DirectoryPath & "\tasks\" & TasksGroupBox.Text.Remove(0, word(19).Length + 3) & ".txt")
                 TasksList.Items.Clear()
             End If
         End If
@@ -143,6 +143,7 @@ Partial Public Class Main
             If save.FileName <> "" Then
                 Dim writer As StreamWriter
                 writer = New StreamWriter(save.FileName)
+                writer.NewLine = vbCrLf
                 '- write the contents of the list-view to the file
                 For item As Integer = 0 To TasksList.Items.Count - 1
                     ' Rows are written as five tab-separated fields, the same order
@@ -251,10 +252,9 @@ Partial Public Class Main
                 ' Dividing gives a Double that is rounded on assignment, so 900 / 14 = 64.29
                 ' becomes 64.
                 Dim totalLines As Integer = pageHeight / measureFont.Height
-                ' Static keeps this offset across PrintPage calls for the life of the form. It
-                ' grows by the characters fitted in the last measured row and is never reset here.
-                ' HasMorePages is never set, so each job prints one page.
-                Static nextItem As Integer
+                ' HasMorePages is never set, so each job prints one page, every row from its first
+                ' character.
+                Dim nextItem As Integer
                 Dim printRect As New RectangleF(leftMargin, topMargin, pageWidth, pageHeight)
 
                 ' LineLimit keeps partly visible lines from being drawn or counted as fitted.
@@ -266,17 +266,16 @@ Partial Public Class Main
 
                 ' The ByRef arguments of MeasureString receive characters fitted into linesToPrint
                 ' and lines filled into totalLines. Each row starts at character nextItem + 1
-                ' because Mid is 1-based. All rows are drawn into the same printRect.
+                ' because Mid is 1-based. Each row is drawn below the lines the row before it filled.
                 While linesPrinted < TasksList.Items.Count
                     ' Determine how many lines can be printed.
                     e.Graphics.MeasureString(Mid((TasksList.Items(linesPrinted).Text & printerCharacter & printerCharacter & TasksList.Items(linesPrinted).SubItems(1).Text & printerCharacter & TasksList.Items(linesPrinted).SubItems(2).Text & printerCharacter & TasksList.Items(linesPrinted).SubItems(3).Text & printerCharacter & TasksList.Items(linesPrinted).SubItems(4).Text), nextItem + 1), measureFont, New SizeF(pageWidth, pageHeight), printFormat, linesToPrint, totalLines)
                     ' Print the lines.
                     e.Graphics.DrawString(Mid((TasksList.Items(linesPrinted).Text & printerCharacter & printerCharacter & TasksList.Items(linesPrinted).SubItems(1).Text & printerCharacter & TasksList.Items(linesPrinted).SubItems(2).Text & printerCharacter & TasksList.Items(linesPrinted).SubItems(3).Text & printerCharacter & TasksList.Items(linesPrinted).SubItems(4).Text), nextItem + 1), printFont, Brushes.Black, printRect, printFormat)
+                    printRect.Y += totalLines * measureFont.GetHeight(e.Graphics)
                     ' Update the loop variable.
                     linesPrinted += 1
                 End While
-                ' Determine where to start printing on the next page.
-                nextItem += linesToPrint
             End With
         Catch ex As Exception
             MsgBox(ex.Message)

@@ -39,6 +39,7 @@ Partial Public Class Main
     Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
     Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
     Friend WithEvents TipOfTheDayToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Dim lngfile As String
 
     ''' <summary>
     ''' The words must be read before they are applied, since napisi_vse_besede only reads from
