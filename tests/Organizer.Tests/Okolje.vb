@@ -127,7 +127,7 @@ Module Okolje
 
     ''' <summary>
     ''' Runs delo and answers each modal window that it opens, so that no test waits on one: a
-    ''' message box with the button of odgovor (or its only one), a file dialog with the file name
+    ''' message box with odgovor, a file dialog with the file name
     ''' datoteka, the print dialog with its OK. Returns the texts of the message boxes.
     ''' </summary>
     Public Function Odgovarjaj(ByVal delo As Action, Optional ByVal odgovor As DialogResult = DialogResult.OK, Optional ByVal datoteka As String = Nothing) As List(Of String)
@@ -136,12 +136,8 @@ Module Okolje
             AddHandler ura.Tick, Sub()
                                      For Each okno As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible).ToArray()
                                          If okno.GetType().Name = "MessageBoxForm" Then
-                                             Dim gumbi = CType(Polje(okno, "buttons"), Button()).Where(Function(g) g IsNot Nothing).ToArray()
-                                             If gumbi.Length = 0 Then Continue For
                                              sporocila.Add(Polje(okno, "msgbox_text"))
-                                             Dim gumb = gumbi.FirstOrDefault(Function(g) g.DialogResult = odgovor)
-                                             If gumb Is Nothing Then gumb = gumbi(0)
-                                             gumb.PerformClick()
+                                             okno.DialogResult = odgovor
                                          ElseIf okno.GetType().Name = "DialogForm" Then
                                              Dim pogovor As Object = Polje(okno, "owner")
                                              If TypeOf pogovor Is FileDialog Then

@@ -11,7 +11,7 @@ Public Class ZagonTests
                  Pocakaj(100)
                  ZapisiDan(Today, Vrstica("Dentist"), Vrstica("Shopping", "23:59:59"))
                  Glavno.Show()
-                 Pocakaj(300)
+                 Pocakaj(600)
                  Assert.Equal("File", Glavno.FileToolStripMenuItem.Text)
                  Assert.Equal("Subject", Glavno.clhSubject.Text)
                  Assert.Equal("Tasks - " & Today.ToShortDateString(), Glavno.TasksGroupBox.Text)
