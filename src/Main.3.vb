@@ -89,10 +89,9 @@ Partial Public Class Main
         stevilominut = SnoozeMinutes.Text
         AlarmStatusLabel.Text = word(172) & ", " & stevilominut - 1 & " " & word(173)
         ' The label counts the minutes left down by one each tick, and the full-screen alarm opens
-        ' when it reaches 0; the snooze then ends until ChooseAlarmOption starts another.
+        ' when it reaches 0.
         SnoozeMinutes.Text = stevilominut - 1
         If (stevilominut - 1) = 0 Then
-            SnoozeTimer.Enabled = False
             AlarmFullScreen.Show()
 
         End If
