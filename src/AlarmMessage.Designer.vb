@@ -47,7 +47,7 @@ Partial Class AlarmMessage
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.AcceptButton = Me.Button1
-        Me.ClientSize = New System.Drawing.Size(260, 91)
+        Me.ClientSize = New System.Drawing.Size(260, 102)
         Me.ControlBox = False
         Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.Label1)

@@ -349,9 +349,10 @@ Partial Public Class Main
         ' and second exactly; the time picker shows the long time format, as the clock time below.
         If DatePicker.Text = Today.Day & "." & Today.Month & "." & Today.Year Then
             If TimePicker.Text = TimeOfDay.ToLongTimeString() Then
-                ' Resets the controls much like turn_off. The snooze timer, stevilominut and
-                ' turned_on are not touched here.
+                ' Resets the controls much like turn_off. The snooze timer and stevilominut are not
+                ' touched here.
                 AlarmFullScreen.Show()
+                turned_on = False
                 TurnOnButton.Text = word(34)
                 RefreshTimer.Enabled = False
                 AlarmStatusLabel.Text = word(32)

@@ -106,7 +106,7 @@ Module Okolje
     ''' A task of today's in English.lng's words (priority, alarm yes or no, no alarm time).
     ''' </summary>
     Public Function Vrstica(ByVal zadeva As String, Optional ByVal ura As String = Nothing, Optional ByVal prednost As String = "Normal") As String
-        Return String.Join(vbTab, zadeva, prednost, Today.ToShortDateString(), If(ura Is Nothing, "No", "Yes"), If(ura, "None"))
+        Return String.Join(vbTab, zadeva, prednost, Today.ToShortDateString(), If(ura Is Nothing, "No", "Yes"), If(ura, "-"))
     End Function
 
     Public Function Zadeve(ByVal seznam As ListView) As String()

@@ -30,8 +30,8 @@ Public Class OpravilaTests
                  DodajOpravilo("Dentist")
                  DodajOpravilo("Shopping")
                  Assert.Equal({"Dentist", "Shopping"}, Zadeve(Glavno.TasksList))
-                 Assert.Equal({String.Join(vbTab, "Dentist", "Normal", Today.ToShortDateString(), "No", "None"),
-                               String.Join(vbTab, "Shopping", "Normal", Today.ToShortDateString(), "No", "None")},
+                 Assert.Equal({String.Join(vbTab, "Dentist", "Normal", Today.ToShortDateString(), "No", "-"),
+                               String.Join(vbTab, "Shopping", "Normal", Today.ToShortDateString(), "No", "-")},
                               File.ReadAllText(Dan(Today)).Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries))
                  Glavno.Dispose()
                  Glavno.Show()

@@ -60,21 +60,21 @@ Public Class OptionsTests
     Public Sub Slovenski_shows_the_main_window_in_Slovenian_and_tasks_go_to_the_captions_day()
         V_UI(Sub()
                  Zacni()
+                 ZapisiDan(Today, Vrstica("Dentist"))
                  Dim moznosti = Odpri()
                  moznosti.LanguageComboBox.SelectedItem = "Slovenski"
                  moznosti.OK_Button.PerformClick()
                  Assert.Equal("Datoteka", Glavno.FileToolStripMenuItem.Text)
+                 Assert.Empty(Odgovarjaj(Sub() Pocakaj(500)))
                  Assert.Equal("Opravila - " & Today.ToShortDateString(), Glavno.TasksGroupBox.Text)
-                 For Each zadeva In {"Zobozdravnik", "Trgovina"}
-                     Glavno.tsbAddTask.PerformClick()
-                     Pocakaj(300)
-                     Okna.AddTask.TextBox1.Text = zadeva
-                     Okna.AddTask.ButtonOK.PerformClick()
-                 Next
+                 Glavno.tsbAddTask.PerformClick()
+                 Pocakaj(300)
+                 Okna.AddTask.TextBox1.Text = "Zobozdravnik"
+                 Okna.AddTask.ButtonOK.PerformClick()
                  Glavno.TasksList.Items(0).Selected = True
                  Glavno.tsbMoveDown.PerformClick()
                  Assert.Equal({Dan(Today)}, Directory.GetFiles(Imenik))
-                 Assert.StartsWith(String.Join(vbTab, "Trgovina", "Normalna", Today.ToShortDateString(), "Ne", "Brez"), File.ReadAllText(Dan(Today)))
+                 Assert.StartsWith(String.Join(vbTab, "Zobozdravnik", "Normalna", Today.ToShortDateString(), "Ne", "-") & vbCrLf & "Dentist", File.ReadAllText(Dan(Today)))
              End Sub)
     End Sub
 End Class
