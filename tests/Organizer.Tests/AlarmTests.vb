@@ -9,7 +9,7 @@ Public Class AlarmTests
         Return Odgovarjaj(Sub() Glavno.TurnOnButton.PerformClick())
     End Function
 
-    Private Sub Izberi(ByVal dremez As Boolean, Optional ByVal minute As Integer = 1)
+    Private Sub IzberiMoznost(ByVal dremez As Boolean, Optional ByVal minute As Integer = 1)
         CType(Odprto("AlarmMessage"), Global.Organizer.AlarmMessage).Button1.PerformClick()
         Pocakaj(200)
         Okna.ChooseAlarmOption.RadioButton2.Checked = dremez
@@ -45,7 +45,7 @@ Public Class AlarmTests
                  Assert.NotNull(Odprto("AlarmFullScreen"))
                  Assert.NotNull(Odprto("AlarmMessage"))
                  Assert.Equal(Beseda(32), Glavno.AlarmStatusLabel.Text)
-                 Izberi(False)
+                 IzberiMoznost(False)
                  Assert.Null(Odprto("AlarmFullScreen"))
                  Assert.Null(Odprto("ChooseAlarmOption"))
                  Assert.Equal(Beseda(34), Glavno.TurnOnButton.Text)
@@ -59,7 +59,7 @@ Public Class AlarmTests
                  Glavno.SnoozeTimer.Interval = 500
                  Okna.AlarmFullScreen.Show()
                  Pocakaj(200)
-                 Izberi(True, 2)
+                 IzberiMoznost(True, 2)
                  Assert.Equal(Beseda(172) & " 2 " & Beseda(173), Glavno.AlarmStatusLabel.Text)
                  Assert.Null(Odprto("AlarmFullScreen"))
                  Pocakaj(500)
@@ -68,7 +68,7 @@ Public Class AlarmTests
                  Pocakaj(500)
                  Assert.Equal(Beseda(172) & ", 0 " & Beseda(173), Glavno.AlarmStatusLabel.Text)
                  Assert.NotNull(Odprto("AlarmFullScreen"))
-                 Izberi(False)
+                 IzberiMoznost(False)
                  Pocakaj(700)
                  Assert.False(Glavno.SnoozeTimer.Enabled)
                  Assert.Equal(Beseda(32), Glavno.AlarmStatusLabel.Text)

@@ -87,6 +87,27 @@ Module Okolje
         Pocakaj(300)
     End Sub
 
+    Public ReadOnly Property Dodaj As Global.Organizer.AddTask
+        Get
+            Return Okna.AddTask
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Adds a task of the shown day through the task toolbar's Add and AddTask's OK.
+    ''' </summary>
+    Public Function DodajOpravilo(ByVal zadeva As String) As List(Of String)
+        Glavno.tsbAddTask.PerformClick()
+        Pocakaj(300)
+        Dodaj.TextBox1.Text = zadeva
+        Return Odgovarjaj(Sub() Dodaj.ButtonOK.PerformClick())
+    End Function
+
+    Public Sub Izberi(ByVal vrstica As Integer)
+        Glavno.TasksList.Items(vrstica).Selected = True
+        Pocakaj(100)
+    End Sub
+
     Public Function Beseda(ByVal indeks As Integer) As String
         Return Glavno.word(indeks)
     End Function

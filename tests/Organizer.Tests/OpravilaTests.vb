@@ -2,27 +2,6 @@ Imports System.Drawing
 
 Public Class OpravilaTests
 
-    Private ReadOnly Property Dodaj As Global.Organizer.AddTask
-        Get
-            Return Okna.AddTask
-        End Get
-    End Property
-
-    ''' <summary>
-    ''' Adds a task of the shown day through the task toolbar's Add and AddTask's OK.
-    ''' </summary>
-    Private Function DodajOpravilo(ByVal zadeva As String) As List(Of String)
-        Glavno.tsbAddTask.PerformClick()
-        Pocakaj(300)
-        Dodaj.TextBox1.Text = zadeva
-        Return Odgovarjaj(Sub() Dodaj.ButtonOK.PerformClick())
-    End Function
-
-    Private Sub Izberi(ByVal vrstica As Integer)
-        Glavno.TasksList.Items(vrstica).Selected = True
-        Pocakaj(100)
-    End Sub
-
     <Fact>
     Public Sub Add_writes_the_day_file_that_reads_back_as_written()
         V_UI(Sub()

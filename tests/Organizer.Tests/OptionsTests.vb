@@ -67,11 +67,8 @@ Public Class OptionsTests
                  Assert.Equal("Datoteka", Glavno.FileToolStripMenuItem.Text)
                  Assert.Empty(Odgovarjaj(Sub() Pocakaj(500)))
                  Assert.Equal("Opravila - " & Today.ToShortDateString(), Glavno.TasksGroupBox.Text)
-                 Glavno.tsbAddTask.PerformClick()
-                 Pocakaj(300)
-                 Okna.AddTask.TextBox1.Text = "Zobozdravnik"
-                 Okna.AddTask.ButtonOK.PerformClick()
-                 Glavno.TasksList.Items(0).Selected = True
+                 DodajOpravilo("Zobozdravnik")
+                 Izberi(0)
                  Glavno.tsbMoveDown.PerformClick()
                  Assert.Equal({Dan(Today)}, Directory.GetFiles(Imenik))
                  Assert.StartsWith(String.Join(vbTab, "Zobozdravnik", "Normalna", Today.ToShortDateString(), "Ne", "-") & vbCrLf & "Dentist", File.ReadAllText(Dan(Today)))
