@@ -78,6 +78,9 @@ Module Okolje
         Global.Organizer.My.MySettings.Default.Reset()
         If Directory.Exists(Imenik) Then Directory.Delete(Imenik, True)
         Directory.CreateDirectory(Imenik)
+        ' Mono's file dialogs open in the folder last shown, else on the desktop, and stop at a message
+        ' box from inside their own button when that folder is gone, as in a new HOME.
+        Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.Desktop, Environment.SpecialFolderOption.DoNotVerify))
         If Not kakor_prvic Then
             Registry.SetValue(Kljuc, "show splash screen at startup", "False")
             Registry.SetValue(Kljuc, "notify icon warning", "False")
