@@ -13,6 +13,7 @@ Public Class ZagonTests
                  Glavno.Show()
                  Pocakaj(600)
                  Assert.Equal("File", Glavno.FileToolStripMenuItem.Text)
+                 Assert.InRange(Glavno.ToolStrip1.Bottom, 1, Glavno.ToolStripContainer1.TopToolStripPanel.Height)
                  Assert.Equal("Subject", Glavno.clhSubject.Text)
                  Assert.Equal("Tasks - " & Today.ToShortDateString(), Glavno.TasksGroupBox.Text)
                  Assert.Equal({"Dentist", "Shopping"}, Zadeve(Glavno.TasksList))
