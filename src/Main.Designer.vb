@@ -7,6 +7,9 @@ Partial Class Main
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         If disposing AndAlso components IsNot Nothing Then
             components.Dispose()
+            ' Mono's NotifyIcon does not add itself to components; left to its finalizer, it ends
+            ' the process before the registry values are written.
+            NotifyIcon1.Dispose()
         End If
         MyBase.Dispose(disposing)
     End Sub
