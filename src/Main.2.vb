@@ -142,6 +142,7 @@ Partial Public Class Main
 
         If preberi("remember last position of main window", False) = True Then
             ' Falls back to 100,100 when no position was stored.
+            Me.StartPosition = FormStartPosition.Manual
             Me.Location = New Point(preberi("locationx", "100"), preberi("locationy", "100"))
         Else
             Me.StartPosition = FormStartPosition.CenterScreen

@@ -54,17 +54,20 @@ Public Class SplosnoTests
     End Sub
 
     <Fact>
-    Public Sub Exit_stores_the_note_and_size_and_the_next_start_shows_them()
+    Public Sub Exit_stores_the_note_size_and_position_and_the_next_start_shows_them()
         V_UI(Sub()
                  Zacni()
+                 Registry.SetValue(Kljuc, "remember last position of main window", "True")
                  Glavno.NotesTextBox.Text = "Buy milk"
                  Glavno.Size = New Size(1000, 600)
+                 Glavno.Location = New Point(30, 15)
                  Glavno.ExitToolStripMenuItem.PerformClick()
                  Assert.Null(Odprto("Main"))
                  Glavno.Show()
                  Pocakaj(300)
                  Assert.Equal("Buy milk", Glavno.NotesTextBox.Text)
                  Assert.Equal(New Size(1000, 600), Glavno.Size)
+                 Assert.Equal(New Point(30, 15), Glavno.Location)
              End Sub)
     End Sub
 
