@@ -85,6 +85,7 @@ Partial Public Class Main
     Private Sub AddToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AddToolStripMenuItem.Click
         AddTask.Text = Me.word(105)
         AddTask.ComboBox1.Text = Me.word(110)
+        AddTask.izberi_item(1)
         AddTask.posodobi()
         AddTask.Show()
     End Sub

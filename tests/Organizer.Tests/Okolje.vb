@@ -97,10 +97,11 @@ Module Okolje
     End Property
 
     ''' <summary>
-    ''' Adds a task of the shown day through the task toolbar's Add and AddTask's OK.
+    ''' Adds a task of the shown day through the task toolbar's Add, or the given item, and AddTask's OK.
     ''' </summary>
-    Public Function DodajOpravilo(ByVal zadeva As String) As List(Of String)
-        Glavno.tsbAddTask.PerformClick()
+    Public Function DodajOpravilo(ByVal zadeva As String, Optional ByVal gumb As ToolStripItem = Nothing) As List(Of String)
+        If gumb Is Nothing Then gumb = Glavno.tsbAddTask
+        gumb.PerformClick()
         Pocakaj(300)
         Dodaj.TextBox1.Text = zadeva
         Return Odgovarjaj(Sub() Dodaj.ButtonOK.PerformClick())

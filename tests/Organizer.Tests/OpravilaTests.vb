@@ -7,7 +7,7 @@ Public Class OpravilaTests
         V_UI(Sub()
                  Zacni()
                  DodajOpravilo("Dentist")
-                 DodajOpravilo("Shopping")
+                 DodajOpravilo("Shopping", Glavno.AddToolStripMenuItem)
                  Assert.Equal({"Dentist", "Shopping"}, Zadeve(Glavno.TasksList))
                  Assert.Equal({String.Join(vbTab, "Dentist", "Normal", Today.ToShortDateString(), "No", "-"),
                                String.Join(vbTab, "Shopping", "Normal", Today.ToShortDateString(), "No", "-")},
