@@ -35,19 +35,19 @@ Public Class AddTask
                 Case "English"
                     lngfile = My.Application.Info.DirectoryPath & "\lang\" & Main.preberi("language", "English") & ".lng"
                 Case "Slovenski"
-                    lngfile = My.Application.Info.DirectoryPath & "\lang\" & Main.preberi("language", "English") & ".lng"
+                    lngfile = My.Application.Info.DirectoryPath & "\lang\" & Main.preberi("language", "Slovenski") & ".lng"
             End Select
             Dim file6 As New System.IO.StreamReader(lngfile, System.Text.Encoding.Default)
             Dim vsebina As String = file6.ReadToEnd
             file6.Close()
-            ' Splitting on Cr alone leaves each line's Lf at its start, and Trim removes it. A
-            ' line without "=" makes temp6(1) throw, and text after a second "=" is dropped.
-            Dim vrstica6() As String = vsebina.Trim().Split(ControlChars.Cr)
+            ' Splitting on Lf leaves each line's Cr at its end, and Trim removes it. A line
+            ' without "=" gives an empty word.
+            Dim vrstica6() As String = vsebina.Trim().Split(ControlChars.Lf)
             Dim temp6() As String
             Dim i6 As Integer
             For i6 = 0 To vrstica6.Length - 1
-                temp6 = vrstica6(i6).Trim().Split("="c)
-                Dim besedilo19 As String = temp6(1)
+                temp6 = vrstica6(i6).Trim().Split("=".ToCharArray(), 2)
+                Dim besedilo19 As String = If(temp6.Length > 1, temp6(1), "")
                 word(i6) = besedilo19
 
             Next

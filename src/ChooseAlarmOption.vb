@@ -14,30 +14,30 @@ Public Class ChooseAlarmOption
     Private Sub branje_besed_v_polje()
         For i = 0 To i = word.Length
 
-            ' Both branches build the same path from the "language" setting, which defaults to
-            ' English.
+            ' Both branches build the path from the "language" setting, which defaults to the
+            ' branch's own language.
             Select Case Main.preberi("language", Main.preberi("setup language", "English"))
                 Case "English"
                     lngfile = My.Application.Info.DirectoryPath & "\lang\" & Main.preberi("language", "English") & ".lng"
 
                 Case "Slovenski"
-                    lngfile = My.Application.Info.DirectoryPath & "\lang\" & Main.preberi("language", "English") & ".lng"
+                    lngfile = My.Application.Info.DirectoryPath & "\lang\" & Main.preberi("language", "Slovenski") & ".lng"
 
             End Select
 
             Dim sr As New IO.StreamReader(lngfile, System.Text.Encoding.Default)
             Dim vsebina As String = sr.ReadToEnd ' Vsebina celotne datoteke v stringu vsebina
             sr.Close()
-            ' Lines are split on CR only and each is trimmed, which drops the LF. The position of
+            ' Lines are split on LF and each is trimmed, which drops the CR. The position of
             ' a line in the file is its index in word, so adding or removing a line shifts every
             ' label read below.
-            Dim lngtext As String() = vsebina.Trim.Split(Chr(13)) ' Vsebina se vpiše v polje "lngtext"
+            Dim lngtext As String() = vsebina.Trim.Split(Chr(10)) ' Vsebina se vpiše v polje "lngtext"
             Dim ii As Integer
             For ii = 0 To lngtext.Length - 1 ' Tukaj se izvede zanka toliko krat, kolikor ima lng datoteka vrstic
-                ' Every line needs an "=", or b(1) throws. Text after a second "=" is not kept.
-                Dim b As String() = lngtext(ii).Trim.Split("=") ' Temu sledi razdelitev vrstice lng v polje b
+                ' A line without an "=" gives an empty word.
+                Dim b As String() = lngtext(ii).Trim.Split("=".ToCharArray(), 2) ' Temu sledi razdelitev vrstice lng v polje b
 
-                Dim besedilo As String = b(1) ' polje b=0 shrani dejanski tekst, b=1 pa samo besedilo v drugi vrstici
+                Dim besedilo As String = If(b.Length > 1, b(1), "") ' polje b=0 shrani dejanski tekst, b=1 pa samo besedilo v drugi vrstici
 
                 word(ii) = besedilo ' besedilo se shrani v polje word(ii) kjer i "broji" vrstice
 

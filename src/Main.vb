@@ -55,16 +55,16 @@ Partial Public Class Main
             If jezik = "English" Then
                 lngfile = My.Application.Info.DirectoryPath & "\lang\" & preberi("language", "English") & ".lng"
             ElseIf jezik = "Slovenski" Then
-                lngfile = My.Application.Info.DirectoryPath & "\lang\" & preberi("language", "English") & ".lng"
+                lngfile = My.Application.Info.DirectoryPath & "\lang\" & preberi("language", "Slovenski") & ".lng"
             End If
             ' Encoding.Default is the system ANSI code page, so a language file saved in another
             ' encoding can show wrong accented letters.
             Dim strrdr As StreamReader = New StreamReader(lngfile, System.Text.Encoding.Default)
             Dim strrd As String = strrdr.ReadToEnd()
             strrdr.Close()
-            ' The file is split on carriage returns only, so each following line still starts with
-            ' its line feed; the Trim below removes it.
-            Dim x As String() = strrd.Trim().Split(Chr(13))
+            ' The file is split on line feeds, so each line but the last still ends with its
+            ' carriage return; the Trim below removes it.
+            Dim x As String() = strrd.Trim().Split(Chr(10))
 
             ' The line number is the word index: line j of the file fills word(j), so lines must
             ' never be reordered, inserted or removed.
@@ -73,9 +73,9 @@ Partial Public Class Main
                 ' translation are lost.
                 Dim st As String = x(j).Trim()     ' just in case you have any really long strings of "\r\n 
                 ' in your text file and want to eliminate them
-                Dim tok As String() = st.Split("=")
+                Dim tok As String() = st.Split("=".ToCharArray(), 2)
 
-                Dim val As String = tok(1)
+                Dim val As String = If(tok.Length > 1, tok(1), "")
                 ' The word array must be at least as long as the file has lines, or this
                 ' assignment throws.
                 word(j) = val

@@ -18,20 +18,18 @@ Public NotInheritable Class SplashScreen
                     ' folder; any other value leaves lngfile as it was.
                     lngfile = My.Application.Info.DirectoryPath & "\lang\" & Main.preberi("language", "English") & ".lng" 'spremenljivka lngfile dobi vrednost poti datoteke z branjem vrednosti  iz inf datoteke,imena vseh .lng datotek in končnica .lng datoteke
                 Case "Slovenski"                            'če sporočilo prebiranja javi slovenski jezik
-                    lngfile = My.Application.Info.DirectoryPath & "\lang\" & Main.preberi("language", "English") & ".lng" 'spremenljivka lngfile dobi vrednost poti datoteke z branjem vrednosti  iz inf datoteke,imena vseh .lng datotek in končnica .lng datoteke
+                    lngfile = My.Application.Info.DirectoryPath & "\lang\" & Main.preberi("language", "Slovenski") & ".lng" 'spremenljivka lngfile dobi vrednost poti datoteke z branjem vrednosti  iz inf datoteke,imena vseh .lng datotek in končnica .lng datoteke
             End Select
             Dim sr As New System.IO.StreamReader(lngfile, System.Text.Encoding.Default) 'deklarira spremenljivko sr kot kodiranje datoteke
             Dim text As String = sr.ReadToEnd                 'spremenljivka besedilo dobi vsebino datoteke
             sr.Close()                                          'zapri datoteko
-            ' Only the CR of CrLf is used as separator; Trim below removes the LF left at the
-            ' start of each next line.
-            Dim lines() As String = text.Trim.Split(ControlChars.CrLf) ' deklaracija spremenljivke, ki pretvori besedilo datoteke v polje in to spremenljivko
+            ' Lines are split on LF; Trim below removes the CR left at the end of each line.
+            Dim lines() As String = text.Trim.Split(ControlChars.Lf) ' deklaracija spremenljivke, ki pretvori besedilo datoteke v polje in to spremenljivko
             Dim y As Integer                                    ' deklaracija spremenljivke y
             For y = 0 To lines.Length - 1                       'za vsako zapisano vrstico v spremenljivki lines, dokler vrstice ne zmanjkajo
-                ' Every line needs an "=" or line(1) fails, and a value holding another "=" keeps
-                ' only the text before it.
-                Dim line() As String = lines(y).Trim.Split("=") ' deklaracija spremenljivke, ki polje razdeli na dva dela
-                Dim imadodanogo As String = line(1)             'spremenljivka dobi vrednosti polja
+                ' A line without an "=" gives an empty word.
+                Dim line() As String = lines(y).Trim.Split("=".ToCharArray(), 2) ' deklaracija spremenljivke, ki polje razdeli na dva dela
+                Dim imadodanogo As String = If(line.Length > 1, line(1), "")             'spremenljivka dobi vrednosti polja
                 ' Words are kept by line position, not by key, so word(120) is the 121st line;
                 ' more than 601 lines overflow the array.
                 word(y) = imadodanogo                           'vrsta polja dobot ime, ki je spremenljivka
@@ -41,8 +39,7 @@ Public NotInheritable Class SplashScreen
 
     Private Sub napisi_vse_besede()                                                      'napiše vse besede
         ApplicationTitle.Text = My.Application.Info.Title                               'dobi ime aplikacije
-        ' Minor and Build are joined with no dot between them, so version 1.2.3 shows as "1.23".
-        Version.Text = word(120) & " " & My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor & My.Application.Info.Version.Build 'izpiše verzijo programa
+        Version.Text = word(120) & " " & My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor & "." & My.Application.Info.Version.Build 'izpiše verzijo programa
         Copyright.Text = My.Application.Info.Copyright                                  'izpiše copyright
     End Sub
 

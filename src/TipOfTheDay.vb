@@ -21,20 +21,18 @@ Public Class TipOfTheDay
                 Case "English"                              'če sporočilo prebiranja javi angleški jezik
                     lngfile = My.Application.Info.DirectoryPath & "\lang\" & Main.preberi("language", "English") & ".lng" 'spremenljivka lngfile dobi vrednost poti datoteke z branjem vrednosti  iz inf datoteke,imena vseh .lng datotek in končnica .lng datoteke
                 Case "Slovenski"                            'če sporočilo prebiranja javi slovenski jezik
-                    lngfile = My.Application.Info.DirectoryPath & "\lang\" & Main.preberi("language", "English") & ".lng" 'spremenljivka lngfile dobi vrednost poti datoteke z branjem vrednosti  iz inf datoteke,imena vseh .lng datotek in končnica .lng datoteke
+                    lngfile = My.Application.Info.DirectoryPath & "\lang\" & Main.preberi("language", "Slovenski") & ".lng" 'spremenljivka lngfile dobi vrednost poti datoteke z branjem vrednosti  iz inf datoteke,imena vseh .lng datotek in končnica .lng datoteke
             End Select
             Dim sr As New System.IO.StreamReader(lngfile, System.Text.Encoding.Default) 'deklarira spremenljivko sr kot kodiranje datoteke
             Dim text As String = sr.ReadToEnd                 'spremenljivka besedilo dobi vsebino datoteke
             sr.Close()                                          'zapri datoteko
-            ' Only the CR of CrLf is used as separator; Trim below removes the LF left at the
-            ' start of each next line.
-            Dim lines() As String = text.Trim.Split(ControlChars.CrLf) ' deklaracija spremenljivke, ki pretvori besedilo datoteke v polje in to spremenljivko
+            ' Lines are split on LF; Trim below removes the CR left at the end of each line.
+            Dim lines() As String = text.Trim.Split(ControlChars.Lf) ' deklaracija spremenljivke, ki pretvori besedilo datoteke v polje in to spremenljivko
             Dim y As Integer                                    ' deklaracija spremenljivke y
             For y = 0 To lines.Length - 1                       'za vsako zapisano vrstico v spremenljivki lines, dokler vrstice ne zmanjkajo
-                ' Every line needs an "=" or line(1) fails, and a value holding another "=" keeps
-                ' only the text before it.
-                Dim line() As String = lines(y).Trim.Split("=") ' deklaracija spremenljivke, ki polje razdeli na dva dela
-                Dim imadodanogo As String = line(1)             'spremenljivka dobi vrednosti polja
+                ' A line without an "=" gives an empty word.
+                Dim line() As String = lines(y).Trim.Split("=".ToCharArray(), 2) ' deklaracija spremenljivke, ki polje razdeli na dva dela
+                Dim imadodanogo As String = If(line.Length > 1, line(1), "")             'spremenljivka dobi vrednosti polja
                 ' Words are kept by line position, not by key, so the indexes used below count
                 ' lines of the file from 0.
                 word(y) = imadodanogo                           'vrsta polja dobot ime, ki je spremenljivka

@@ -38,18 +38,26 @@ Public Class AlarmTests
 
     <Fact>
     Public Sub Alarm_rings_at_the_set_second_and_shut_down_ends_it()
-        V_UI(Sub()
-                 Zacni()
-                 Nastavi(Now.AddSeconds(2))
-                 Pocakaj(3500)
-                 Assert.NotNull(Odprto("AlarmFullScreen"))
-                 Assert.NotNull(Odprto("AlarmMessage"))
-                 Assert.Equal(Beseda(32), Glavno.AlarmStatusLabel.Text)
-                 IzberiMoznost(False)
-                 Assert.Null(Odprto("AlarmFullScreen"))
-                 Assert.Null(Odprto("ChooseAlarmOption"))
-                 Assert.Equal(Beseda(34), Glavno.TurnOnButton.Text)
-             End Sub)
+        ' The language file's unused lines are left blank.
+        Dim jezik As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "lang", "English.lng")
+        Dim izvirnik As String = File.ReadAllText(jezik)
+        File.WriteAllText(jezik, izvirnik.Replace(vbCrLf & "unused=" & vbCrLf, vbCrLf & vbCrLf))
+        Try
+            V_UI(Sub()
+                     Zacni()
+                     Nastavi(Now.AddSeconds(2))
+                     Pocakaj(3500)
+                     Assert.NotNull(Odprto("AlarmFullScreen"))
+                     Assert.NotNull(Odprto("AlarmMessage"))
+                     Assert.Equal(Beseda(32), Glavno.AlarmStatusLabel.Text)
+                     IzberiMoznost(False)
+                     Assert.Null(Odprto("AlarmFullScreen"))
+                     Assert.Null(Odprto("ChooseAlarmOption"))
+                     Assert.Equal(Beseda(34), Glavno.TurnOnButton.Text)
+                 End Sub)
+        Finally
+            File.WriteAllText(jezik, izvirnik)
+        End Try
     End Sub
 
     <Fact>
