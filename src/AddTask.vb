@@ -207,11 +207,11 @@ Public Class AddTask
                 Dim file As New StreamReader(My.Application.Info.DirectoryPath & "\tasks\" & CStr(DateTimePicker1.Value) & ".txt")
                 Dim vsebina As String = file.ReadToEnd
                 file.Close()
-                Dim vrstica() As String = vsebina.Trim().Split(ControlChars.Cr)
+                Dim vrstica() As String = vsebina.Trim().Split(New Char() {ControlChars.Cr}, StringSplitOptions.RemoveEmptyEntries)
                 Dim temp() As String
                 Dim i As Integer
                 For i = 0 To vrstica.Length - 1
-                    temp = vrstica(i).Trim().Split(ControlChars.Tab)
+                    temp = (vrstica(i).Trim() & New String(ControlChars.Tab, 4)).Split(ControlChars.Tab)
                     Dim sprejem As ListViewItem = Main.TasksList.Items.Add(temp(0))
                     sprejem.SubItems.AddRange(New String() {temp(1), temp(2), temp(3), temp(4)})
                 Next
@@ -321,12 +321,12 @@ Public Class AddTask
         Dim file As New StreamReader(My.Application.Info.DirectoryPath & "\tasks\" & CStr(DateTimePicker1.Value) & ".txt")
         Dim vsebina As String = file.ReadToEnd
         file.Close()
-        ' Every line needs five tab-separated fields; fewer makes temp(4) throw.
-        Dim vrstica() As String = vsebina.Trim().Split(ControlChars.Cr)
+        ' Four more tabs leave fields missing from the end of a line empty.
+        Dim vrstica() As String = vsebina.Trim().Split(New Char() {ControlChars.Cr}, StringSplitOptions.RemoveEmptyEntries)
         Dim temp() As String
         Dim i As Integer
         For i = 0 To vrstica.Length - 1
-            temp = vrstica(i).Trim().Split(ControlChars.Tab)
+            temp = (vrstica(i).Trim() & New String(ControlChars.Tab, 4)).Split(ControlChars.Tab)
             Dim sprejem As ListViewItem = Main.TasksList.Items.Add(temp(0))
             sprejem.SubItems.AddRange(New String() {temp(1), temp(2), temp(3), temp(4)})
         Next

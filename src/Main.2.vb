@@ -232,23 +232,23 @@ Partial Public Class Main
         If My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath & "\tasks\" & Today & ".txt") Then
             TasksList.Items.Clear()
             Dim stevilka As Integer
-            Dim reader As New StreamReader(My.Application.Info.DirectoryPath & "\tasks\" & Today & ".txt", System.Text.Encoding.Default)
+            Dim reader As New StreamReader(My.Application.Info.DirectoryPath & "\tasks\" & Today & ".txt", System.Text.Encoding.UTF8)
             Dim vsebina As String = reader.ReadToEnd
             reader.Close()
             vsebina = vsebina.Trim
 
             Dim vrstice() As String
-            ' Lines are split on CR only. The Trim on each line removes the LF that follows it.
-            vrstice = vsebina.Split(ControlChars.CR)
+            ' Lines are split on CR only. The Trim on each line removes the LF that follows it. An
+            ' empty file gives no line.
+            vrstice = vsebina.Split(New Char() {ControlChars.Cr}, StringSplitOptions.RemoveEmptyEntries)
 
             For stevilka = 0 To vrstice.Length - 1
                 Dim podatki() As String
                 Dim vrstica As String
                 vrstica = vrstice(stevilka).Trim
-                ' Each line must hold at least five tab-separated fields, or podatki(4) raises
-                ' IndexOutOfRangeException. An empty file yields one empty line and fails the same
-                ' way.
-                podatki = vrstica.Split(ControlChars.Tab)
+                ' Four more tabs leave fields missing from the end of a line, as those the Trim
+                ' drops, empty.
+                podatki = (vrstica & New String(ControlChars.Tab, 4)).Split(ControlChars.Tab)
                 Dim item As ListViewItem = TasksList.Items.Add(podatki(0))
                 ' add the remaining subitem columns
                 item.SubItems.AddRange(New String() {podatki(1), podatki(2), podatki(3), podatki(4)})

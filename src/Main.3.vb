@@ -283,20 +283,19 @@ Partial Public Class Main
         If My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath & "\tasks\" & e.Start & ".txt") Then
             TasksList.Items.Clear()
             Dim lines As String()
-            Dim Reader As New StreamReader(My.Application.Info.DirectoryPath & "\tasks\" & e.Start & ".txt", System.Text.Encoding.Default)
+            Dim Reader As New StreamReader(My.Application.Info.DirectoryPath & "\tasks\" & e.Start & ".txt", System.Text.Encoding.UTF8)
             Dim text As String
             text = Reader.ReadToEnd
             Reader.Close()
             ' Trimming first stops a trailing newline from producing an empty last line.
             Dim input As String = text.Trim()
-            ' Splitting on vbCrLf here splits on the carriage return only, so each following line
-            ' keeps a leading line feed, which the Trim below removes.
-            lines = input.Split(vbCrLf)
+            ' Splitting on the carriage return leaves each following line a leading line feed,
+            ' which the Trim below removes.
+            lines = input.Split(New Char() {ControlChars.Cr}, StringSplitOptions.RemoveEmptyEntries)
             For i As Integer = 0 To lines.Length - 1
                 input = lines(i).Trim()
-                ' Each line needs five tab-separated fields; fewer fields, including an empty
-                ' file, throw IndexOutOfRangeException.
-                Dim parts As String() = input.Split(vbTab)
+                ' Four more tabs leave fields missing from the end of a line empty.
+                Dim parts As String() = (input & New String(ControlChars.Tab, 4)).Split(vbTab)
                 With TasksList.Items.Add(parts(0))
                     .SubItems.AddRange(New String() {parts(1), parts(2), parts(3), parts(4)})
                 End With
@@ -326,19 +325,19 @@ Partial Public Class Main
         If My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath & "\tasks\" & Today & ".txt") Then
             SeznamZaOpozorila.Items.Clear()
             Dim lines As String()
-            Dim Reader As New StreamReader(My.Application.Info.DirectoryPath & "\tasks\" & Today & ".txt", System.Text.Encoding.Default)
+            Dim Reader As New StreamReader(My.Application.Info.DirectoryPath & "\tasks\" & Today & ".txt", System.Text.Encoding.UTF8)
             Dim text As String
             text = Reader.ReadToEnd
             Reader.Close()
             Dim input As String = text.Trim()
-            lines = input.Split(vbCrLf)
+            lines = input.Split(New Char() {ControlChars.Cr}, StringSplitOptions.RemoveEmptyEntries)
             For i As Integer = 0 To lines.Length - 1
                 input = lines(i).Trim()
-                Dim parts As String() = input.Split(vbTab)
+                Dim parts As String() = (input & New String(ControlChars.Tab, 4)).Split(vbTab)
                 With SeznamZaOpozorila.Items.Add(parts(0))
                     .SubItems.AddRange(New String() {parts(1), parts(2), parts(3), parts(4)})
                 End With
-                If Not parts(4) = word(93) Then
+                If Not parts(4) = word(93) And Not parts(4) = "" Then
                     Try
                         ' TimeOfDay is truncated to whole seconds, so a task's alarm opens only on
                         ' a tick that lands within that exact second.
@@ -405,15 +404,15 @@ Partial Public Class Main
             If My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath & "\tasks\" & Today & ".txt") Then
                 TasksList.Items.Clear()
                 Dim lines As String()
-                Dim Reader As New StreamReader(My.Application.Info.DirectoryPath & "\tasks\" & Today & ".txt", System.Text.Encoding.Default)
+                Dim Reader As New StreamReader(My.Application.Info.DirectoryPath & "\tasks\" & Today & ".txt", System.Text.Encoding.UTF8)
                 Dim text As String
                 text = Reader.ReadToEnd
                 Reader.Close()
                 Dim input As String = text.Trim()
-                lines = input.Split(vbCrLf)
+                lines = input.Split(New Char() {ControlChars.Cr}, StringSplitOptions.RemoveEmptyEntries)
                 For i As Integer = 0 To lines.Length - 1
                     input = lines(i).Trim()
-                    Dim parts As String() = input.Split(vbTab)
+                    Dim parts As String() = (input & New String(ControlChars.Tab, 4)).Split(vbTab)
                     With TasksList.Items.Add(parts(0))
                         .SubItems.AddRange(New String() {parts(1), parts(2), parts(3), parts(4)})
                     End With

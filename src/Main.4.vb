@@ -185,18 +185,17 @@ Partial Public Class Main
                         TasksList.Items.Clear()
                         Dim reader As StreamReader
                         Dim bufferedData As String
-                        reader = New StreamReader(.FileName, Encoding.Default)
+                        reader = New StreamReader(.FileName, Encoding.UTF8)
                         bufferedData = reader.ReadToEnd()
                         reader.Close()
                         ' Split with vbCrLf passes only its first character, so rows break on CR
                         ' alone. The LF left at the start of each following row is removed by the
                         ' Trim on the next line.
-                        Dim Rows() As String = bufferedData.Trim.Split(vbCrLf)
+                        Dim Rows() As String = bufferedData.Trim.Split(New Char() {ControlChars.Cr}, StringSplitOptions.RemoveEmptyEntries)
                         For r As Integer = 0 To Rows.Length - 1
-                            ' Each row needs five tab-separated fields. Trim also strips trailing
-                            ' tabs, so a row whose last fields are empty yields fewer parts. s(4)
-                            ' then throws, and the catch below reports it.
-                            Dim s() As String = Rows(r).Trim.Split(vbTab)
+                            ' Trim also strips trailing tabs, so a row whose last fields are empty
+                            ' yields fewer parts; four more tabs put them back empty.
+                            Dim s() As String = (Rows(r).Trim & New String(ControlChars.Tab, 4)).Split(vbTab)
                             With TasksList.Items.Add(s(0))
                                 .SubItems.AddRange(New String() {s(1), s(2), s(3), s(4)})
                             End With

@@ -149,6 +149,10 @@ Public Class OpravilaTests
                  Odgovarjaj(Sub() Glavno.OpenToolStripMenuItem.PerformClick(), datoteka:=seznam)
                  Assert.Equal({"One", "Two"}, Zadeve(Glavno.TasksList))
                  Assert.Equal("Normal", Glavno.TasksList.Items(1).SubItems(1).Text)
+                 File.WriteAllText(seznam, String.Join(vbTab, "Gym", "Low", Today.ToShortDateString(), "No", "") & vbCrLf & Vrstica("Dentist") & vbCrLf)
+                 Assert.Empty(Odgovarjaj(Sub() Glavno.OpenToolStripMenuItem.PerformClick(), datoteka:=seznam))
+                 Assert.Equal({"Gym", "Dentist"}, Zadeve(Glavno.TasksList))
+                 Assert.Equal("", Glavno.TasksList.Items(0).SubItems(4).Text)
              End Sub)
     End Sub
 
