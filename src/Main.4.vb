@@ -70,13 +70,14 @@ Partial Public Class Main
     ''' <summary>
     ''' default_value is a String, so defaults like True or 7 arrive as text and are converted back
     ''' on assignment. Registry.GetValue returns the default when the value is missing but Nothing
-    ''' when the key itself is missing.
+    ''' when the key itself is missing, as before the first save; the default is returned then too.
     ''' </summary>
     Function preberi(ByVal value_name As String, ByVal default_value As String) As Object
         Dim Registry_Read As Object
         Registry_Read = My.Computer.Registry.GetValue _
           ("HKEY_CURRENT_USER\Software\EvraVan\Organizer 2.0\", _
            value_name, default_value)
+        If Registry_Read Is Nothing Then Registry_Read = default_value
         Return Registry_Read
     End Function
 #End Region
