@@ -72,6 +72,16 @@ Public Class OptionsTests
                  Glavno.tsbMoveDown.PerformClick()
                  Assert.Equal({Dan(Today)}, Directory.GetFiles(Imenik))
                  Assert.StartsWith(String.Join(vbTab, "Zobozdravnik", "Normalna", Today.ToShortDateString(), "Ne", "-") & vbCrLf & "Dentist", File.ReadAllText(Dan(Today)))
+                 Glavno.Calendar.SetDate(Today.AddDays(1))
+                 DodajOpravilo("Trgovina")
+                 Assert.StartsWith("Trgovina" & vbTab, File.ReadAllText(Dan(Today.AddDays(1))))
+                 Izberi(0)
+                 Glavno.tsbEditTask.PerformClick()
+                 Pocakaj(300)
+                 Dodaj.DateTimePicker1.Value = Today.AddDays(2)
+                 Odgovarjaj(Sub() Dodaj.ButtonOK.PerformClick())
+                 Assert.False(File.Exists(Dan(Today.AddDays(1))))
+                 Assert.StartsWith("Trgovina" & vbTab, File.ReadAllText(Dan(Today.AddDays(2))))
              End Sub)
     End Sub
 End Class
