@@ -198,7 +198,7 @@ Public Class AddTask
             Else
                 ' The file is deleted rather than left empty. An empty file would split into one
                 ' blank line with too few fields, and the loader would fail on it.
-                My.Computer.FileSystem.DeleteFile(My.Application.Info.DirectoryPath & "\tasks\" & Main.TasksGroupBox.Text.Remove(0, word(19).Length + 3) & ".txt")
+                File.Delete(My.Application.Info.DirectoryPath & "\tasks\" & Main.TasksGroupBox.Text.Remove(0, word(19).Length + 3) & ".txt")
             End If
             ' The target day's tasks are loaded before the moved task is appended, so rewriting
             ' that file keeps them.

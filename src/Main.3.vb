@@ -216,7 +216,7 @@ Partial Public Class Main
         If TasksList.Items.Count = 0 Then
             ' The day's file name is the group box caption with its first word(19).Length + 3
             ' characters removed.
-            My.Computer.FileSystem.DeleteFile(My.Application.Info.DirectoryPath & "\tasks\" & TasksGroupBox.Text.Remove(0, word(19).Length + 3) & ".txt")
+            File.Delete(My.Application.Info.DirectoryPath & "\tasks\" & TasksGroupBox.Text.Remove(0, word(19).Length + 3) & ".txt")
         Else
             ' The file format is one line per task with five tab-separated fields in column order.
             Dim Writer As New System.IO.StreamWriter(My.Application.Info.DirectoryPath & "\tasks\" & TasksGroupBox.Text.Remove(0, word(19).Length + 3) & ".txt")
@@ -311,7 +311,7 @@ Partial Public Class Main
             Dim answer As Object
             answer = MsgBox(word(174) & " " & TasksGroupBox.Text.Remove(0, word(19).Length + 3) & ". " & word(168), vbQuestion & vbYesNo)
             If answer = vbYes Then
-                My.Computer.FileSystem.DeleteFile(My.Application.Info.DirectoryPath & "\tasks\" & TasksGroupBox.Text.Remove(0, word(19).Length + 3) & ".txt")
+                File.Delete(My.Application.Info.DirectoryPath & "\tasks\" & TasksGroupBox.Text.Remove(0, word(19).Length + 3) & ".txt")
                 TasksList.Items.Clear()
             End If
         End If

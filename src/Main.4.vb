@@ -117,7 +117,7 @@ Partial Public Class Main
             ' name below.
             new_list = MsgBox(Me.word(174) & " " & TasksGroupBox.Text.Remove(0, word(19).Length + 3) & ". " & Me.word(168), 32 & 4)
             If new_list = MsgBoxResult.Yes Then
-                My.Computer.FileSystem.DeleteFile(My.Application.Info.DirectoryPath & "\tasks\" & TasksGroupBox.Text.Remove(0, word(19).Length + 3) & ".txt")
+                File.Delete(My.Application.Info.DirectoryPath & "\tasks\" & TasksGroupBox.Text.Remove(0, word(19).Length + 3) & ".txt")
                 TasksList.Items.Clear()
             End If
         End If

@@ -153,6 +153,8 @@ Public Class OpravilaTests
                  Assert.Empty(Odgovarjaj(Sub() Glavno.OpenToolStripMenuItem.PerformClick(), datoteka:=seznam))
                  Assert.Equal({"Gym", "Dentist"}, Zadeve(Glavno.TasksList))
                  Assert.Equal("", Glavno.TasksList.Items(0).SubItems(4).Text)
+                 Odgovarjaj(Sub() Glavno.NewToolStripButton1.PerformClick(), DialogResult.Yes)
+                 Assert.Empty(Glavno.TasksList.Items)
              End Sub)
     End Sub
 
