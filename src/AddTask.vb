@@ -196,8 +196,8 @@ Public Class AddTask
                 Next
                 file.Close()
             Else
-                ' The file is deleted rather than left empty. An empty file would split into one
-                ' blank line with too few fields, and the loader would fail on it.
+                ' The file is deleted rather than left empty, so an existing file means the day
+                ' has tasks.
                 File.Delete(My.Application.Info.DirectoryPath & "\tasks\" & Main.TasksGroupBox.Text.Remove(0, word(19).Length + 3) & ".txt")
             End If
             ' The target day's tasks are loaded before the moved task is appended, so rewriting
@@ -321,11 +321,11 @@ Public Class AddTask
         Dim file As New StreamReader(My.Application.Info.DirectoryPath & "\tasks\" & CStr(DateTimePicker1.Value) & ".txt")
         Dim vsebina As String = file.ReadToEnd
         file.Close()
-        ' Four more tabs leave fields missing from the end of a line empty.
         Dim vrstica() As String = vsebina.Trim().Split(New Char() {ControlChars.Cr}, StringSplitOptions.RemoveEmptyEntries)
         Dim temp() As String
         Dim i As Integer
         For i = 0 To vrstica.Length - 1
+            ' Four more tabs leave fields missing from the end of a line empty.
             temp = (vrstica(i).Trim() & New String(ControlChars.Tab, 4)).Split(ControlChars.Tab)
             Dim sprejem As ListViewItem = Main.TasksList.Items.Add(temp(0))
             sprejem.SubItems.AddRange(New String() {temp(1), temp(2), temp(3), temp(4)})
