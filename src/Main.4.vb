@@ -40,15 +40,15 @@ Partial Public Class Main
         ' 7 is Day.Default in the Day enumeration. Monday through Sunday are 0 to 6.
         Calendar.FirstDayOfWeek = preberi("first day of week", 7)
 
-        'zabeleжnica
-        Dim zabeleжnica_nastavitev As String
-        zabeleжnica_nastavitev = preberi("font", "Tahoma, 12 pt")
+        'zabeležnica
+        Dim zabeleznica_nastavitev As String
+        zabeleznica_nastavitev = preberi("font", "Tahoma, 12 pt")
         ' The stored font string is split by fixed positions. For the default "Tahoma, 12 pt",
         ' dropping the last 7 characters gives the name "Tahoma". Keeping the last 5 ("12 pt") and
         ' removing 3 from index 2 gives the size "12". Only a two-digit size followed by " pt"
         ' parses this way.
-        NotesTextBox.Font = New Font(zabeleжnica_nastavitev.Remove(zabeleжnica_nastavitev.Length - 7, 7), _
-                                        zabeleжnica_nastavitev.Remove(0, zabeleжnica_nastavitev.Length - 5).Remove(2, 3))
+        NotesTextBox.Font = New Font(zabeleznica_nastavitev.Remove(zabeleznica_nastavitev.Length - 7, 7), _
+                                        zabeleznica_nastavitev.Remove(0, zabeleznica_nastavitev.Length - 5).Remove(2, 3))
         NotesTextBox.Text = preberi("note", "")
         ' Colours use FromWin32's 0x00BBGGRR layout. For example, 33023 = &H0080FF gives R 255, G
         ' 128, B 0. A value matching no Case leaves the current image and colour unchanged.
