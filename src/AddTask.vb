@@ -37,18 +37,18 @@ Public Class AddTask
                 Case "Slovenski"
                     lngfile = My.Application.Info.DirectoryPath & "\lang\" & Main.preberi("language", "Slovenski") & ".lng"
             End Select
-            Dim file6 As New System.IO.StreamReader(lngfile, System.Text.Encoding.Default)
-            Dim vsebina As String = file6.ReadToEnd
-            file6.Close()
+            Dim file As New System.IO.StreamReader(lngfile, System.Text.Encoding.Default)
+            Dim vsebina As String = file.ReadToEnd
+            file.Close()
             ' Splitting on Lf leaves each line's Cr at its end, and Trim removes it. A line
             ' without "=" gives an empty word.
-            Dim vrstica6() As String = vsebina.Trim().Split(ControlChars.Lf)
-            Dim temp6() As String
-            Dim i6 As Integer
-            For i6 = 0 To vrstica6.Length - 1
-                temp6 = vrstica6(i6).Trim().Split("=".ToCharArray(), 2)
-                Dim besedilo19 As String = If(temp6.Length > 1, temp6(1), "")
-                word(i6) = besedilo19
+            Dim vrstica() As String = vsebina.Trim().Split(ControlChars.Lf)
+            Dim temp() As String
+            Dim j As Integer
+            For j = 0 To vrstica.Length - 1
+                temp = vrstica(j).Trim().Split("=".ToCharArray(), 2)
+                Dim besedilo As String = If(temp.Length > 1, temp(1), "")
+                word(j) = besedilo
 
             Next
         Next

@@ -32,10 +32,10 @@ Public Class TipOfTheDay
             For y = 0 To lines.Length - 1                       'za vsako zapisano vrstico v spremenljivki lines, dokler vrstice ne zmanjkajo
                 ' A line without an "=" gives an empty word.
                 Dim line() As String = lines(y).Trim.Split("=".ToCharArray(), 2) ' deklaracija spremenljivke, ki polje razdeli na dva dela
-                Dim imadodanogo As String = If(line.Length > 1, line(1), "")             'spremenljivka dobi vrednosti polja
+                Dim besedilo As String = If(line.Length > 1, line(1), "")                'spremenljivka dobi vrednosti polja
                 ' Words are kept by line position, not by key, so the indexes used below count
                 ' lines of the file from 0.
-                word(y) = imadodanogo                           'vrsta polja dobot ime, ki je spremenljivka
+                word(y) = besedilo                              'vrsta polja dobot ime, ki je spremenljivka
             Next
         Next
     End Sub
