@@ -192,7 +192,7 @@ Public Class AddTask
                 For i = 0 To Main.TasksList.Items.Count - 1
                     Dim senderItem As Object = Main.TasksList.Items.Item(i)
 
-                    file.WriteLine(senderItem.Text & Chr(9) & senderItem.SubItems(1).Text & Chr(9) & senderItem.SubItems(2).Text & Chr(9) & senderItem.SubItems(3).Text & Chr(9) & senderItem.SubItems(4).Text)
+                    file.WriteLine(senderItem.Text & vbTab & senderItem.SubItems(1).Text & vbTab & senderItem.SubItems(2).Text & vbTab & senderItem.SubItems(3).Text & vbTab & senderItem.SubItems(4).Text)
                 Next
                 file.Close()
             Else
@@ -340,7 +340,7 @@ Public Class AddTask
             Dim senderItem As Object = Main.TasksList.Items.Item(i)
             ' Row order is subject, priority, due date, alarm yes/no text, alarm time. The readers
             ' at 436 and 538 expect the same order.
-            file.WriteLine(senderItem.Text & Chr(9) & senderItem.SubItems(1).Text & Chr(9) & senderItem.SubItems(2).Text & Chr(9) & senderItem.SubItems(3).Text & Chr(9) & senderItem.SubItems(4).Text)
+            file.WriteLine(senderItem.Text & vbTab & senderItem.SubItems(1).Text & vbTab & senderItem.SubItems(2).Text & vbTab & senderItem.SubItems(3).Text & vbTab & senderItem.SubItems(4).Text)
         Next
         file.Close()
     End Sub

@@ -31,7 +31,7 @@ Public Class ChooseAlarmOption
             ' Lines are split on LF and each is trimmed, which drops the CR. The position of
             ' a line in the file is its index in word, so adding or removing a line shifts every
             ' label read below.
-            Dim lngtext As String() = vsebina.Trim.Split(Chr(10)) ' Vsebina se vpiše v polje "lngtext"
+            Dim lngtext As String() = vsebina.Trim.Split(ControlChars.Lf) ' Vsebina se vpiše v polje "lngtext"
             Dim ii As Integer
             For ii = 0 To lngtext.Length - 1 ' Tukaj se izvede zanka toliko krat, kolikor ima lng datoteka vrstic
                 ' A line without an "=" gives an empty word.

@@ -43,7 +43,7 @@ Partial Public Class Main
         ' The label shows word(33) only while turn_on has armed the alarm. Answering No keeps the
         ' window open.
         If AlarmStatusLabel.Text = word(33) Then
-            Dim msg = MsgBox(word(167) & Chr(13) & word(168), MsgBoxStyle.Question + _
+            Dim msg = MsgBox(word(167) & vbCr & word(168), MsgBoxStyle.Question + _
             MsgBoxStyle.YesNo)
             If msg = MsgBoxResult.No Then
                 e.Cancel = True
@@ -207,7 +207,7 @@ Partial Public Class Main
         TimePicker.Text = "6:00:00"
 
         If preberi("notify icon warning", True) = True Then
-            NotifyIcon1.ShowBalloonTip(10000, word(181), word(182) & Chr(13) & Chr(10) & word(183) & Chr(13) & Chr(10) & word(184), ToolTipIcon.Info)
+            NotifyIcon1.ShowBalloonTip(10000, word(181), word(182) & vbCrLf & word(183) & vbCrLf & word(184), ToolTipIcon.Info)
         End If
 
         ' Layout is derived from the calendar, and the order matters because each box is placed

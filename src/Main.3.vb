@@ -222,11 +222,8 @@ Partial Public Class Main
             Dim Writer As New System.IO.StreamWriter(My.Application.Info.DirectoryPath & "\tasks\" & TasksGroupBox.Text.Remove(0, word(19).Length + 3) & ".txt")
             Writer.NewLine = vbCrLf
             For j As Integer = 0 To TasksList.Items.Count - 1
-                Dim Item As Object
-                Dim tab As Object
-                tab = vbTab
-                Item = TasksList.Items(j)
-                Writer.WriteLine(Item.Text & tab & Item.SubItems(1).Text & tab & Item.SubItems(2).Text & tab & Item.SubItems(3).Text & tab & Item.SubItems(4).Text)
+                Dim Item As ListViewItem = TasksList.Items(j)
+                Writer.WriteLine(Item.Text & vbTab & Item.SubItems(1).Text & vbTab & Item.SubItems(2).Text & vbTab & Item.SubItems(3).Text & vbTab & Item.SubItems(4).Text)
             Next
             Writer.Close()
         End If
@@ -257,11 +254,8 @@ Partial Public Class Main
         Dim Writer As New System.IO.StreamWriter(My.Application.Info.DirectoryPath & "\tasks\" & TasksGroupBox.Text.Remove(0, word(19).Length + 3) & ".txt")
         Writer.NewLine = vbCrLf
         For i As Integer = 0 To TasksList.Items.Count - 1
-            Dim Item As Object
-            Dim tab As Object
-            tab = vbTab
-            Item = TasksList.Items(i)
-            Writer.WriteLine(Item.Text & tab & Item.SubItems(1).Text & tab & Item.SubItems(2).Text & tab & Item.SubItems(3).Text & tab & Item.SubItems(4).Text)
+            Dim Item As ListViewItem = TasksList.Items(i)
+            Writer.WriteLine(Item.Text & vbTab & Item.SubItems(1).Text & vbTab & Item.SubItems(2).Text & vbTab & Item.SubItems(3).Text & vbTab & Item.SubItems(4).Text)
         Next
         Writer.Close()
     End Sub

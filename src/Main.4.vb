@@ -150,14 +150,12 @@ Partial Public Class Main
                 For item As Integer = 0 To TasksList.Items.Count - 1
                     ' Rows are written as five tab-separated fields, the same order
                     ' odpri_poljuben_seznam reads back.
-                    Dim ch As Object = Chr(9)
-                    Dim thisitem As Object
-                    thisitem = TasksList.Items(item)
+                    Dim thisitem As ListViewItem = TasksList.Items(item)
                     writer.WriteLine( _
-                        thisitem.Text & ch & _
-                        thisitem.SubItems(1).Text & ch & _
-                        thisitem.SubItems(2).Text & ch & _
-                        thisitem.SubItems(3).Text & ch & _
+                        thisitem.Text & vbTab & _
+                        thisitem.SubItems(1).Text & vbTab & _
+                        thisitem.SubItems(2).Text & vbTab & _
+                        thisitem.SubItems(3).Text & vbTab & _
                         thisitem.SubItems(4).Text)
                 Next
                 writer.Close()
@@ -262,17 +260,15 @@ Partial Public Class Main
                 Dim printFormat As New StringFormat(StringFormatFlags.LineLimit)
                 Dim linesPrinted As Integer = 0
                 Dim linesToPrint As Integer
-                Dim printerCharacter
-                printerCharacter = Chr(9)
 
                 ' The ByRef arguments of MeasureString receive characters fitted into linesToPrint
                 ' and lines filled into totalLines. Each row starts at character nextItem + 1
                 ' because Mid is 1-based. Each row is drawn below the lines the row before it filled.
                 While linesPrinted < TasksList.Items.Count
                     ' Determine how many lines can be printed.
-                    e.Graphics.MeasureString(Mid((TasksList.Items(linesPrinted).Text & printerCharacter & printerCharacter & TasksList.Items(linesPrinted).SubItems(1).Text & printerCharacter & TasksList.Items(linesPrinted).SubItems(2).Text & printerCharacter & TasksList.Items(linesPrinted).SubItems(3).Text & printerCharacter & TasksList.Items(linesPrinted).SubItems(4).Text), nextItem + 1), measureFont, New SizeF(pageWidth, pageHeight), printFormat, linesToPrint, totalLines)
+                    e.Graphics.MeasureString(Mid((TasksList.Items(linesPrinted).Text & vbTab & vbTab & TasksList.Items(linesPrinted).SubItems(1).Text & vbTab & TasksList.Items(linesPrinted).SubItems(2).Text & vbTab & TasksList.Items(linesPrinted).SubItems(3).Text & vbTab & TasksList.Items(linesPrinted).SubItems(4).Text), nextItem + 1), measureFont, New SizeF(pageWidth, pageHeight), printFormat, linesToPrint, totalLines)
                     ' Print the lines.
-                    e.Graphics.DrawString(Mid((TasksList.Items(linesPrinted).Text & printerCharacter & printerCharacter & TasksList.Items(linesPrinted).SubItems(1).Text & printerCharacter & TasksList.Items(linesPrinted).SubItems(2).Text & printerCharacter & TasksList.Items(linesPrinted).SubItems(3).Text & printerCharacter & TasksList.Items(linesPrinted).SubItems(4).Text), nextItem + 1), printFont, Brushes.Black, printRect, printFormat)
+                    e.Graphics.DrawString(Mid((TasksList.Items(linesPrinted).Text & vbTab & vbTab & TasksList.Items(linesPrinted).SubItems(1).Text & vbTab & TasksList.Items(linesPrinted).SubItems(2).Text & vbTab & TasksList.Items(linesPrinted).SubItems(3).Text & vbTab & TasksList.Items(linesPrinted).SubItems(4).Text), nextItem + 1), printFont, Brushes.Black, printRect, printFormat)
                     printRect.Y += totalLines * measureFont.GetHeight(e.Graphics)
                     ' Update the loop variable.
                     linesPrinted += 1

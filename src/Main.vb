@@ -64,7 +64,7 @@ Partial Public Class Main
             strrdr.Close()
             ' The file is split on line feeds, so each line but the last still ends with its
             ' carriage return; the Trim below removes it.
-            Dim x As String() = strrd.Trim().Split(Chr(10))
+            Dim x As String() = strrd.Trim().Split(ControlChars.Lf)
 
             ' The line number is the word index: line j of the file fills word(j), so lines must
             ' never be reordered, inserted or removed.
