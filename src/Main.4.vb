@@ -115,7 +115,7 @@ Partial Public Class Main
             Dim new_list As Object
             ' The caption after word(19) & " - " is used as the list name here and as the file
             ' name below.
-            new_list = MsgBox(Me.word(174) & " " & TasksGroupBox.Text.Remove(0, word(19).Length + 3) & ". " & Me.word(168), 32 & 4)
+            new_list = MsgBox(Me.word(174) & " " & TasksGroupBox.Text.Remove(0, word(19).Length + 3) & ". " & Me.word(168), vbQuestion & vbYesNo)
             If new_list = MsgBoxResult.Yes Then
                 File.Delete(My.Application.Info.DirectoryPath & "\tasks\" & TasksGroupBox.Text.Remove(0, word(19).Length + 3) & ".txt")
                 TasksList.Items.Clear()
