@@ -30,7 +30,7 @@ Public Class AddTask
     End Sub
 
     Private Sub branje_besed_v_polje()
-        For i = 0 To CInt(i = word.Length)
+        For i = 0 To i = word.Length
             Select Case Main.preberi("language", Main.preberi("setup language", "English"))
                 Case "English"
                     lngfile = My.Application.Info.DirectoryPath & "\lang\" & Main.preberi("language", "English") & ".lng"
@@ -85,13 +85,13 @@ Public Class AddTask
     Private Sub preveri_uro()
         If DateTimePicker2.Text.Length = 7 Then
             ura = "0" & DateTimePicker2.Text
-            hours = CInt(ura.Remove(2, 6))
-            minutes = CInt(ura.Remove(0, 3).Remove(2, 3))
-            seconds = CInt(ura.Remove(0, 6))
+            hours = ura.Remove(2, 6)
+            minutes = ura.Remove(0, 3).Remove(2, 3)
+            seconds = ura.Remove(0, 6)
         Else
-            hours = CInt(DateTimePicker2.Text.Remove(2, DateTimePicker2.Text.Length - 2))
-            minutes = CInt(DateTimePicker2.Text.Remove(0, 3).Remove(2, 3))
-            seconds = CInt(DateTimePicker2.Text.Remove(0, 6))
+            hours = DateTimePicker2.Text.Remove(2, DateTimePicker2.Text.Length - 2)
+            minutes = DateTimePicker2.Text.Remove(0, 3).Remove(2, 3)
+            seconds = DateTimePicker2.Text.Remove(0, 6)
         End If
         ' Only a time at least one second after now passes; the current second is rejected. Only
         ' the clock is compared, so callers run this only when the due date is today.
@@ -203,8 +203,8 @@ Public Class AddTask
             ' The target day's tasks are loaded before the moved task is appended, so rewriting
             ' that file keeps them.
             Main.TasksList.Items.Clear()
-            If My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath & "\tasks\" & CStr(DateTimePicker1.Value) & ".txt") Then
-                Dim file As New StreamReader(My.Application.Info.DirectoryPath & "\tasks\" & CStr(DateTimePicker1.Value) & ".txt")
+            If My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath & "\tasks\" & DateTimePicker1.Value & ".txt") Then
+                Dim file As New StreamReader(My.Application.Info.DirectoryPath & "\tasks\" & DateTimePicker1.Value & ".txt")
                 Dim vsebina As String = file.ReadToEnd
                 file.Close()
                 Dim vrstica() As String = vsebina.Trim().Split(New Char() {ControlChars.Cr}, StringSplitOptions.RemoveEmptyEntries)
@@ -246,7 +246,7 @@ Public Class AddTask
         ' Otherwise saving would write the other day's tasks into this file.
         If CDate(Main.TasksGroupBox.Text.Remove(0, word(19).Length + 3)) <> DateTimePicker1.Value Then
             Main.TasksList.Items.Clear()
-            If My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath & "\tasks\" & CStr(DateTimePicker1.Value) & ".txt") Then
+            If My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath & "\tasks\" & DateTimePicker1.Value & ".txt") Then
                 odpridatotekovglavnemseznamu()
             End If
         End If
@@ -318,7 +318,7 @@ Public Class AddTask
 
     Private Sub odpridatotekovglavnemseznamu()
         Main.TasksList.Items.Clear()
-        Dim file As New StreamReader(My.Application.Info.DirectoryPath & "\tasks\" & CStr(DateTimePicker1.Value) & ".txt")
+        Dim file As New StreamReader(My.Application.Info.DirectoryPath & "\tasks\" & DateTimePicker1.Value & ".txt")
         Dim vsebina As String = file.ReadToEnd
         file.Close()
         Dim vrstica() As String = vsebina.Trim().Split(New Char() {ControlChars.Cr}, StringSplitOptions.RemoveEmptyEntries)
@@ -333,7 +333,7 @@ Public Class AddTask
     End Sub
 
     Private Sub pisanjevdatoteko()
-        Dim file As New StreamWriter(My.Application.Info.DirectoryPath & "\tasks\" & CStr(DateTimePicker1.Value) & ".txt")
+        Dim file As New StreamWriter(My.Application.Info.DirectoryPath & "\tasks\" & DateTimePicker1.Value & ".txt")
         file.NewLine = vbCrLf
         Dim i As Integer
         For i = 0 To Main.TasksList.Items.Count - 1
