@@ -19,7 +19,6 @@ Public Class AnalogClockFullScreen
         AnalogClock1.InnerColor = Main.AnalogClock1.InnerColor
         AnalogClock1.ClockStyle = AnalogClock.ClockStyles.Standard
         AnalogClock1.NumberStyle = Main.AnalogClock1.NumberStyle
-        AnalogClock1.TickStyle = Main.AnalogClock1.TickStyle
         AnalogClock1.HandStyle = Main.AnalogClock1.HandStyle
         AnalogClock1.DateStyle = AnalogClock.DateStyles.None
         Me.Location = New Point(0, 0)
@@ -43,7 +42,7 @@ Public Class AnalogClockFullScreen
     ''' second.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        AnalogClock1.Caption = Main.AnalogClock1.caption
+        AnalogClock1.Caption = Main.AnalogClock1.Caption
     End Sub
 
 

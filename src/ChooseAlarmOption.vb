@@ -66,10 +66,10 @@ Public Class ChooseAlarmOption
             Main.TurnOnButton.Text = word(34)
 
         Else
-            Main.AlarmStatusLabel.text = word(172) & " " & NumericUpDown1.Value & " " & word(173)
+            Main.AlarmStatusLabel.Text = word(172) & " " & NumericUpDown1.Value & " " & word(173)
             ' The designer limits NumericUpDown1 to 1 through 60, so the snooze length is always
             ' in that range.
-            Main.SnoozeMinutes.text = NumericUpDown1.Value
+            Main.SnoozeMinutes.Text = NumericUpDown1.Value
             Main.SnoozeTimer.Enabled = True
             Main.TurnOnButton.Text = word(35)
         End If
