@@ -339,7 +339,7 @@ Public Class AddTask
         For i = 0 To Main.TasksList.Items.Count - 1
             Dim senderItem As Object = Main.TasksList.Items.Item(i)
             ' Row order is subject, priority, due date, alarm yes/no text, alarm time. The readers
-            ' at 436 and 538 expect the same order.
+            ' of day files, such as odpridatotekovglavnemseznamu, expect the same order.
             file.WriteLine(senderItem.Text & vbTab & senderItem.SubItems(1).Text & vbTab & senderItem.SubItems(2).Text & vbTab & senderItem.SubItems(3).Text & vbTab & senderItem.SubItems(4).Text)
         Next
         file.Close()

@@ -16,7 +16,7 @@ Partial Public Class Main
 
     Friend WithEvents CalendarStatusLabel As System.Windows.Forms.ToolStripStatusLabel
 
-    Private Sub WindowState_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WindowStateTimer.Tick
+    Private Sub WindowStateTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WindowStateTimer.Tick
         ' Any value other than word(60) to word(63) leaves the caption unchanged.
         Dim nastavitev = preberi("caption type", "Caption...")
         If nastavitev = word(60) Then
@@ -236,9 +236,8 @@ Partial Public Class Main
             ' And binds tighter than Or, so this reads as (moving up and staying at 0 or above) or
             ' (moving down and staying at Count or below).
             If intDistance < 0 And (intIndex + intDistance >= 0) Or intDistance > 0 And (intIndex + intDistance <= TasksList.Items.Count) Then
-                Dim objItem As New ListViewItem
                 ' The same item object is removed and reinserted, so its subitems move with it.
-                objItem = TasksList.SelectedItems(0)
+                Dim objItem As ListViewItem = TasksList.SelectedItems(0)
                 TasksList.BeginUpdate()
                 TasksList.Items.Remove(objItem)
                 TasksList.Items.Insert(intIndex + intDistance, objItem)

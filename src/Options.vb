@@ -119,8 +119,8 @@ Public Class Options
         zapisi("note background", ozadja(BackgroundComboBox.SelectedIndex))
 
         ' The main window reads the chosen language first, so that the caption type is stored
-        ' in the words that WindowState_Tick compares it with. The note being typed is kept, and
-        ' the list shows today's tasks again, as the caption that posodobi writes says.
+        ' in the words that WindowStateTimer_Tick compares it with. The note being typed is kept,
+        ' and the list shows today's tasks again, as the caption that posodobi writes says.
         Dim zabelezka As String = Main.NotesTextBox.Text
         Main.posodobi()
         zapisi("caption type", Main.word(60 + CaptionTypeComboBox.SelectedIndex))
