@@ -117,7 +117,7 @@ Public Class ChooseAlarmOption
             Label1.Enabled = False
         End If
         Me.AcceptButton = OK_Button
-        Me.Cancel_Button = Cancel_Button
+        Me.CancelButton = Cancel_Button
     End Sub
 
     Private Sub NumericUpDown1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown1.ValueChanged
